@@ -463,6 +463,7 @@ Public Class FormXxxCC
                 '起動画面でキャンセルボタンが押されている場合には起動画面を1度だけ表示する
                 My.Settings.MenuSettingShowStartupWindow = True
                 Me.Close()
+                Exit Sub
             End If
 
         End If

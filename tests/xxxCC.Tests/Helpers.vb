@@ -36,10 +36,37 @@ Public Module Helpers
         Return File.ReadAllLines(path, Sjis)
     End Function
 
+    ''' <summary>Mono の Windows Forms の内部フィールド (メッセージボックスの本文、ファイルダイアログの部品)</summary>
+    Private Function MonoField(ByVal owner As Object, ByVal name As String) As Object
+        Dim type As Type = owner.GetType()
+        Do Until type Is Nothing
+            Dim field As FieldInfo = type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)
+            If field IsNot Nothing Then Return field.GetValue(owner)
+            type = type.BaseType
+        Loop
+        Return Nothing
+    End Function
+
     ''' <summary>メッセージボックスは「タイトル: 本文」、その他のウィンドウはタイトル</summary>
     Public Function Describe(ByVal f As Form) As String
-        Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Return If(text Is Nothing, f.Text, f.Text & ": " & CStr(text.GetValue(f)))
+        Dim text As Object = MonoField(f, "msgbox_text")
+        Return If(text Is Nothing, f.Text, f.Text & ": " & CStr(text))
+    End Function
+
+    ''' <summary>ファイルダイアログへの応答: ファイル名を入力して「開く」「保存」を押す</summary>
+    Public Function Choose(ByVal dialog As FileDialog, ByVal path As String) As Action(Of Form)
+        Return Sub(w)
+                   DirectCast(MonoField(dialog, "fileNameComboBox"), ComboBox).Text = path
+                   DirectCast(MonoField(dialog, "openSaveButton"), Button).PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>ボタンやメニューを押し、その間に開いたモーダルウィンドウに answers で応答する</summary>
+    Public Function Press(ByVal item As Object, ByVal ParamArray answers() As Action(Of Form)) As List(Of String)
+        Using d As New Dialogs(answers)
+            item.PerformClick()
+            Return d.Seen
+        End Using
     End Function
 
 End Module
@@ -69,7 +96,12 @@ Public Class Dialogs
             If f.Modal AndAlso f.Visible AndAlso Not answered.Contains(f) Then
                 answered.Add(f)
                 Seen.Add(f.GetType().Name & " " & Describe(f))
-                If answers.Count > 0 Then answers.Dequeue()(f) Else f.Close()
+                Try
+                    If answers.Count > 0 Then answers.Dequeue()(f) Else f.Close()
+                Catch ex As Exception
+                    Seen.Add(ex.Message)
+                    f.Close()
+                End Try
             End If
         Next
     End Sub
