@@ -274,4 +274,19 @@ Public Class MainWindowTests
         Assert.Equal("XYZCC - jr1xyz", f.Text)
     End Sub
 
+    <Fact>
+    Public Sub FileButtonsChooseLogAndResultFiles()
+        Saved("", "")
+        Dim log As String = WriteLog(Rec("JA1AAA", "7.0", "CW", "200101"))
+        Dim result As String = NewResultFileName()
+        Dim f As FormXxxCC = Open()
+        Press(f.ButtonLogFileOpen, Choose(f.OpenFileDialog1, log))
+        Press(f.ButtonResultFileSelect, Choose(f.SaveFileDialog1, result))
+
+        Assert.Equal(Path.GetFileName(log), f.LabelLogFileName.Text)
+        Assert.Equal(result, f.ToolTip1.GetToolTip(f.LabelResultFileName))
+        Settings.ResultFileName = result
+        Assert.Equal({"    1 JA1AAA"}, Rows(Count(f)))
+    End Sub
+
 End Class
