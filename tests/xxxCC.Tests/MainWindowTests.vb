@@ -78,16 +78,19 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub CountByBandPutsEachContactInItsBandColumn()
-        Saved(WriteLog(Rec("JA1AAA", "7.025", "CW", "200101"), Rec("JA1AAA", "14.025", "CW", "200101"),
-                       Rec("JA1AAA", "145.00", "FM", "200101"), Rec("JA1AAA", "1200", "FM", "200101"),
-                       Rec("JA1AAA", "14/21", "CW", "200101"), Rec("JA1AAA", "7.001", "CW", "200101"),
-                       Rec("JA2BBB", "430.00", "FM", "200101")))
+        ' 下限と順位は全バンドの合計で決まる
+        Saved(WriteLog(Rec("JA3CCC", "7.025", "CW", "200101"), Rec("JA3CCC", "14.025", "CW", "200101"),
+                       Rec("JA3CCC", "145.00", "FM", "200101"), Rec("JA3CCC", "1200", "FM", "200101"),
+                       Rec("JA3CCC", "14/21", "CW", "200101"), Rec("JA3CCC", "7.001", "CW", "200101"),
+                       Rec("JA2BBB", "430.00", "FM", "200101"), Rec("JA2BBB", "430.00", "FM", "200101"),
+                       Rec("JA1AAA", "7.025", "CW", "200101")))
         Settings.CheckBoxIsExpanded = True
+        Settings.TextBoxMinimumQsoCount = "2"
         Dim report As String() = Count(Open())
 
         Assert.Equal({"QSO  CALLSIGN 1.9 3.5   7  10  14  18  21  24  28  50 144 430 1.2 2.4 5.6 etc",
-                      "   6 JA1AAA :           2       1                       1       1           1",
-                      "   1 JA2BBB :                                               1                "}, Rows(report))
+                      "   6 JA3CCC :           2       1                       1       1           1",
+                      "   2 JA2BBB :                                               2                "}, Rows(report))
     End Sub
 
     <Fact>
