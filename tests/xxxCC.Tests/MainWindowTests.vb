@@ -292,4 +292,23 @@ Public Class MainWindowTests
         Assert.Equal({"    1 JA1AAA"}, Rows(Count(f)))
     End Sub
 
+    <Fact>
+    Public Sub SettingsSavedFromDefaultsOpenTheWindowAtTheNextStart()
+        ' 設定ファイルのない初めての起動: 既定値のまま開いて閉じ、終了時と同じく保存し、次の起動で読み直す
+        Dim folder As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
+        For Each config As String In Directory.GetFiles(folder, "user.config", SearchOption.AllDirectories).Where(Function(p) p.Contains("xxxCC.Tests"))
+            File.Delete(config)
+        Next
+        Settings.Reload()
+        Settings.MenuSettingShowStartupWindow = False
+        Settings.MyCallsign = "ja1abc"
+        Open().Close()
+        Settings.Save()
+        Settings.Reload()
+
+        Dim f As FormXxxCC = Open()
+        Assert.Equal(New Date(2011, 12, 11), f.DateTimePicker1.Value)
+        Assert.True(f.CheckBoxModeAll.Checked)
+    End Sub
+
 End Class
