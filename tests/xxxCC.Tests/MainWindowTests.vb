@@ -96,11 +96,12 @@ Public Class MainWindowTests
     <Fact>
     Public Sub ModeChoiceCountsOnlyTheChosenModes()
         Saved(WriteLog(Rec("JA1CW", "7.0", "CW", "200101"), Rec("JA1SSB", "7.0", "SSB", "200101"), Rec("JA1USB", "7.0", "USB", "200101"),
-                       Rec("JA1LSB", "7.0", "LSB", "200101"), Rec("JA1FM", "7.0", "FM", "200101"), Rec("JA1PSK", "7.0", "PSK", "200101")))
+                       Rec("JA1LSB", "7.0", "LSB", "200101"), Rec("JA1FM", "7.0", "FM", "200101"), Rec("JA1PSK", "7.0", "PSK", "200101"),
+                       Rec("JA1RTT", "7.0", "RTT", "200101")))
         Dim f As FormXxxCC = Open()
 
         Assert.False(f.PanelMode.Enabled)
-        Assert.Equal({"    1 JA1CW", "    1 JA1FM", "    1 JA1LSB", "    1 JA1PSK", "    1 JA1SSB", "    1 JA1USB"}, Rows(Count(f)))
+        Assert.Equal({"    1 JA1CW", "    1 JA1FM", "    1 JA1LSB", "    1 JA1PSK", "    1 JA1RTT", "    1 JA1SSB", "    1 JA1USB"}, Rows(Count(f)))
 
         f.CheckBoxModeAll.Checked = False
         Assert.True(f.PanelMode.Enabled)
@@ -111,9 +112,12 @@ Public Class MainWindowTests
 
         f.CheckBoxModeCW.Checked = False
         f.CheckBoxModeSSB.Checked = False
+        f.CheckBoxModeRTTY.Checked = True
         f.CheckBoxModeAny.Checked = True
         f.TextBoxModeAny.Text = "PSK"
-        Assert.Equal({"    1 JA1PSK"}, Rows(Count(f)))
+        report = Count(f)
+        Assert.Equal("*** 集計対象モード：RTTY, PSK", report(4))
+        Assert.Equal({"    1 JA1PSK", "    1 JA1RTT"}, Rows(report))
     End Sub
 
     <Fact>
