@@ -541,6 +541,10 @@ Public Class FormXxxCC
         If SettingResetWarning.ShowDialog() = Windows.Forms.DialogResult.OK Then
             '■初期化が選択されたら、設定を初期化する
             My.Settings.Reset()
+            '■Monoではデータバインドされたコントロールが設定の変更に追従しないため、値を読み直す
+            For Each b As Binding In Me.BindingContext(My.Settings).Bindings
+                b.ReadValue()
+            Next
             
             '■期間選択をユーザー設定値由来で設定する
             RadioButtonPeriodAll.Checked = My.Settings.RadioButtonPeriodAll

@@ -232,9 +232,13 @@ Public Class MainWindowTests
         Settings.RadioButtonPeriodAll = False
         Settings.RadioButtonPeriodYear = True
         Dim f As FormXxxCC = Open()
+        f.TextBoxMinimumQsoCount.Text = "2"
+        f.CheckBoxModeAll.Checked = False
+        f.CheckBoxIsExpanded.Checked = False
 
         Press(f.MenuSettingReset, Sub(w) DirectCast(w, SettingResetWarning).Cancel_Button.PerformClick())
         Assert.True(f.RadioButtonPeriodYear.Checked)
+        Assert.Equal("2", f.TextBoxMinimumQsoCount.Text)
         Assert.Equal(Path.GetFileName(log), f.LabelLogFileName.Text)
         Assert.Equal("ABCCC - ja1abc", f.Text)
         Assert.False(f.MenuSettingShowStartupWindow.Checked)
@@ -245,6 +249,9 @@ Public Class MainWindowTests
         Assert.Equal("設定してください", f.LabelResultFileName.Text)
         Assert.Equal("xxxCC", f.Text)
         Assert.True(f.MenuSettingShowStartupWindow.Checked)
+        Assert.Equal("100", f.TextBoxMinimumQsoCount.Text)
+        Assert.True(f.CheckBoxModeAll.Checked)
+        Assert.True(f.CheckBoxIsExpanded.Checked)
         Assert.Equal({"MessageBoxForm ログファイル未選択エラー: ログファイルを選択してください"}, Press(f.ButtonExec))
     End Sub
 
