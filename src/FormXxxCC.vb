@@ -652,13 +652,14 @@ Public Class FormXxxCC
             DateTimePicker1.CustomFormat = "yyyy/MM/dd"
             DateTimePicker2.CustomFormat = "yyyy/MM/dd"
             pediodIndex = 4
+            DateTimePicker_ValueChanged(sender, e)
         End If
     End Sub
     Private Sub DateTimePicker_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker2.ValueChanged, DateTimePicker1.ValueChanged
-        ' The check runs whatever period is selected. While the start date is after the end date,
-        ' counting is blocked, and the period buttons stay locked until the dates are put in
-        ' order.
-        If DateTimePicker1.Value.Date > DateTimePicker2.Value.Date Then
+        ' The check runs only for 任意期間, the one period that uses the end date. While its start
+        ' date is after the end date, counting is blocked, and the period buttons stay locked until
+        ' the dates are put in order.
+        If RadioButtonPeriodAny.Checked AndAlso DateTimePicker1.Value.Date > DateTimePicker2.Value.Date Then
             ErrorProvider1.SetError(LabelDatePeriod, "集計開始日が終了日より後になっています")
             ButtonExec.Enabled = False
             ' PanelPeriodの中にGroupBoxをもう一つ作る手もあるけど冗畳な気がしなくもない

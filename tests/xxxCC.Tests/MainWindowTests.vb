@@ -173,8 +173,13 @@ Public Class MainWindowTests
 
         Saved(WriteLog(Rec("JA1AAA", "7.0", "CW", "200101"), "JA1AAA  7.0"))
         f = Open()
+        ' 終了日を使わない年なら開始日が後でも集計でき、任意期間に切り替えると止まる
+        f.RadioButtonPeriodYear.Checked = True
         f.DateTimePicker2.Value = New Date(2020, 1, 1)
         f.DateTimePicker1.Value = New Date(2020, 1, 2)
+        Assert.True(f.ButtonExec.Enabled)
+        Assert.True(f.PanelPeriod.Enabled)
+        f.RadioButtonPeriodAny.Checked = True
         Assert.False(f.ButtonExec.Enabled)
         Assert.False(f.PanelPeriod.Enabled)
         f.DateTimePicker2.Value = New Date(2020, 1, 3)
