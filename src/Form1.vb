@@ -102,8 +102,9 @@ Public Class Form1
     ''' Count contacts per callsign, keep those at or above the minimum, and write them sorted.
     ''' </summary>
     Private Sub xxxcc()
+        Dim logFileStream As FileStream = Nothing
         Try
-            Dim logFileStream As New FileStream(logFileName, FileMode.Open, FileAccess.Read, FileShare.Read)
+            logFileStream = New FileStream(logFileName, FileMode.Open, FileAccess.Read, FileShare.Read)
             Dim logFileReader As New StreamReader(logFileStream)
 
             Dim dic As New Dictionary(Of String, Integer)
@@ -146,6 +147,9 @@ Public Class Form1
         Catch ex As Exception
             Cursor = Cursors.Default
             MessageBox.Show("ファイルIOエラー", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            ' エラーで抜けたときもログファイルを閉じる
+            If logFileStream IsNot Nothing Then logFileStream.Close()
         End Try
     End Sub
 
@@ -153,8 +157,9 @@ Public Class Form1
     ''' Same tally, but also splits each callsign's count across 16 band columns.
     ''' </summary>
     Private Sub e_xxxcc()
+        Dim logFileStream As FileStream = Nothing
         Try
-            Dim logFileStream As New FileStream(logFileName, FileMode.Open, FileAccess.Read, FileShare.Read)
+            logFileStream = New FileStream(logFileName, FileMode.Open, FileAccess.Read, FileShare.Read)
             Dim logFileReader As New StreamReader(logFileStream)
 
             Dim dic As New Dictionary(Of String, Integer())
@@ -251,6 +256,9 @@ Public Class Form1
         Catch ex As Exception
             Cursor = Cursors.Default
             MessageBox.Show("ファイルIOエラー", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            ' エラーで抜けたときもログファイルを閉じる
+            If logFileStream IsNot Nothing Then logFileStream.Close()
         End Try
     End Sub
 End Class

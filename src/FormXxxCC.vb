@@ -238,7 +238,7 @@ Public Class FormXxxCC
         Dim logRec As String
         Dim logItem() As String
         Dim logDateTime As Date
-        Dim originalLogFileStream, resultFileStream As System.IO.FileStream
+        Dim originalLogFileStream As System.IO.FileStream = Nothing, resultFileStream As System.IO.FileStream = Nothing
         Dim originalLogFileReader As System.IO.StreamReader
         Dim writer As System.IO.StreamWriter
         Dim logText As HamlogText
@@ -310,6 +310,10 @@ Public Class FormXxxCC
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString, "エラーが発生しました", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            'エラーで抜けたときもファイルを閉じる (閉じたあとの Close は何もしない)
+            If originalLogFileStream IsNot Nothing Then originalLogFileStream.Close()
+            If resultFileStream IsNot Nothing Then resultFileStream.Close()
         End Try
 
     End Sub
@@ -320,7 +324,7 @@ Public Class FormXxxCC
         Dim logRec As String
         Dim logItem() As String
         Dim logDateTime As Date
-        Dim originalLogFileStream, resultFileStream As System.IO.FileStream
+        Dim originalLogFileStream As System.IO.FileStream = Nothing, resultFileStream As System.IO.FileStream = Nothing
         Dim originalLogFileReader As System.IO.StreamReader
         Dim logText As HamlogText
         Dim doneForm As FormDone
@@ -416,6 +420,10 @@ Public Class FormXxxCC
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString, "エラーが発生しました", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            'エラーで抜けたときもファイルを閉じる (閉じたあとの Close は何もしない)
+            If originalLogFileStream IsNot Nothing Then originalLogFileStream.Close()
+            If resultFileStream IsNot Nothing Then resultFileStream.Close()
         End Try
 
     End Sub
