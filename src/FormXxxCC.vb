@@ -8,7 +8,7 @@ Public Class FormXxxCC
     Private resultFileName As String
     Private myCallsign As String
     Private mySuffix As String
-    Private pediodIndex As Integer
+    Private periodIndex As Integer
     Private minimumQsoCount As Integer
     Private selectModeRegex As String
     Private selectMode As String
@@ -275,7 +275,7 @@ Public Class FormXxxCC
 
                 ' IsMatch is unanchored, so an alternative matches anywhere inside field 5. Field
                 ' 0 is the callsign key, and fields 8 to 10 feed GetDateTime.
-                If isDateInPeriod(logDateTime, pediodIndex) = True _
+                If isDateInPeriod(logDateTime, periodIndex) = True _
                         AndAlso Regex.IsMatch(logItem(5), selectModeRegex) = True Then
 
                     If callsignDictionary.ContainsKey(logItem(0)) = False Then
@@ -290,7 +290,7 @@ Public Class FormXxxCC
             '結果ファイル書き出しループ
             resultFileStream = New System.IO.FileStream(resultFileName, IO.FileMode.Create, IO.FileAccess.Write, IO.FileShare.None)
             writer = New System.IO.StreamWriter(resultFileStream, System.Text.Encoding.GetEncoding(932))
-            Me.writeResultHeader(myCallsign, writer, pediodIndex)
+            Me.writeResultHeader(myCallsign, writer, periodIndex)
 
             '■名前を持つと、タプルのメソッドをつかえる！
             For Each callsignList In myQueryOfCallsignList
@@ -370,7 +370,7 @@ Public Class FormXxxCC
 
                 logDateTime = logText.GetDateTime(logItem(8), logItem(9), logItem(10))
 
-                If isDateInPeriod(logDateTime, pediodIndex) = True _
+                If isDateInPeriod(logDateTime, periodIndex) = True _
                         AndAlso Regex.IsMatch(logItem(5), selectModeRegex) = True Then
                     If callsignDictionary.ContainsKey(logItem(0)) = False Then
                         'なければ 0 で初期自して、ディクショナリを作る
@@ -388,7 +388,7 @@ Public Class FormXxxCC
             '結果ファイル書き出しループ
             resultFileStream = New System.IO.FileStream(resultFileName, IO.FileMode.Create, IO.FileAccess.Write, IO.FileShare.None)
             writer = New System.IO.StreamWriter(resultFileStream, System.Text.Encoding.GetEncoding(932))
-            Me.writeResultHeader(myCallsign, writer, pediodIndex)
+            Me.writeResultHeader(myCallsign, writer, periodIndex)
             ' Each label here sits in a 4-character cell so it lines up with the band counts
             ' written below.
             writer.WriteLine("QSO  CALLSIGN 1.9 3.5   7  10  14  18  21  24  28  50 144 430 1.2 2.4 5.6 etc")
@@ -430,7 +430,7 @@ Public Class FormXxxCC
 
     Private Sub FormXxxCC_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' Setting Checked raises each CheckedChanged handler, which sets pediodIndex and the
+        ' Setting Checked raises each CheckedChanged handler, which sets periodIndex and the
         ' picker state. A separate assignment is not needed.
         RadioButtonPeriodAll.Checked = My.Settings.RadioButtonPeriodAll
         RadioButtonPeriodYear.Checked = My.Settings.RadioButtonPeriodYear
@@ -618,7 +618,7 @@ Public Class FormXxxCC
             DateTimePicker2.Enabled = False
             LabelDatePeriod.Enabled = False
             DateTimePicker1.CustomFormat = "yyyy/MM/dd"
-            pediodIndex = 0
+            periodIndex = 0
         End If
     End Sub
 
@@ -628,7 +628,7 @@ Public Class FormXxxCC
             DateTimePicker2.Enabled = False
             LabelDatePeriod.Enabled = False
             DateTimePicker1.CustomFormat = "yyyy"
-            pediodIndex = 1
+            periodIndex = 1
         End If
     End Sub
 
@@ -638,7 +638,7 @@ Public Class FormXxxCC
             DateTimePicker2.Enabled = False
             LabelDatePeriod.Enabled = False
             DateTimePicker1.CustomFormat = "yyyy/MM"
-            pediodIndex = 2
+            periodIndex = 2
         End If
     End Sub
 
@@ -648,7 +648,7 @@ Public Class FormXxxCC
             DateTimePicker2.Enabled = False
             LabelDatePeriod.Enabled = False
             DateTimePicker1.CustomFormat = "yyyy/MM/dd"
-            pediodIndex = 3
+            periodIndex = 3
         End If
     End Sub
 
@@ -659,7 +659,7 @@ Public Class FormXxxCC
             LabelDatePeriod.Enabled = True
             DateTimePicker1.CustomFormat = "yyyy/MM/dd"
             DateTimePicker2.CustomFormat = "yyyy/MM/dd"
-            pediodIndex = 4
+            periodIndex = 4
             DateTimePicker_ValueChanged(sender, e)
         End If
     End Sub
