@@ -236,7 +236,7 @@ Public Class FormXxxCC
     Private Sub xxxCC()
         
         Dim logRec As String
-        Dim logItem() As String
+        Dim logItems() As String
         Dim logDateTime As Date
         Dim originalLogFileStream As System.IO.FileStream = Nothing, resultFileStream As System.IO.FileStream = Nothing
         Dim originalLogFileReader As System.IO.StreamReader
@@ -247,7 +247,7 @@ Public Class FormXxxCC
         Try
             'HamlogTextインスタンスを生成
             logText = New HamlogText
-            ReDim logItem(logText.NoOfLogItem - 1)
+            ReDim logItems(logText.NoOfLogItem - 1)
 
             ' コールサインをキーに、そのコールサインでのQSO数をValueに持つDictionary
             Dim callsignDictionary As New Dictionary(Of String, Integer)
@@ -270,18 +270,17 @@ Public Class FormXxxCC
             Do While Not originalLogFileReader.EndOfStream
                 'ログを１件取得する
                 logRec = originalLogFileReader.ReadLine()
-                logItem = logText.SplitLogItem(logRec)
-                logDateTime = logText.GetDateTime(logItem(8), logItem(9), logItem(10))
+                logItems = logText.SplitLogItem(logRec)
+                logDateTime = logText.GetDateTime(logItems(LogItem._date), logItems(LogItem.time), logItems(LogItem.tz))
 
-                ' IsMatch is unanchored, so an alternative matches anywhere inside field 5. Field
-                ' 0 is the callsign key, and fields 8 to 10 feed GetDateTime.
+                ' IsMatch is unanchored, so an alternative matches anywhere inside the mode field.
                 If isDateInPeriod(logDateTime, periodIndex) = True _
-                        AndAlso Regex.IsMatch(logItem(5), selectModeRegex) = True Then
+                        AndAlso Regex.IsMatch(logItems(LogItem.mode), selectModeRegex) = True Then
 
-                    If callsignDictionary.ContainsKey(logItem(0)) = False Then
-                        callsignDictionary.Add(logItem(0), 0)
+                    If callsignDictionary.ContainsKey(logItems(LogItem.callsign)) = False Then
+                        callsignDictionary.Add(logItems(LogItem.callsign), 0)
                     End If
-                    callsignDictionary(logItem(0)) += 1
+                    callsignDictionary(logItems(LogItem.callsign)) += 1
                 End If
             Loop
             originalLogFileReader.Close()
@@ -322,7 +321,7 @@ Public Class FormXxxCC
         Dim bandIndex As Integer
         Dim writer As System.IO.StreamWriter
         Dim logRec As String
-        Dim logItem() As String
+        Dim logItems() As String
         Dim logDateTime As Date
         Dim originalLogFileStream As System.IO.FileStream = Nothing, resultFileStream As System.IO.FileStream = Nothing
         Dim originalLogFileReader As System.IO.StreamReader
@@ -333,7 +332,7 @@ Public Class FormXxxCC
 
             'HamlogTextインスタンスを生成
             logText = New HamlogText
-            ReDim logItem(logText.NoOfLogItem - 1)
+            ReDim logItems(logText.NoOfLogItem - 1)
 
             ' コールサインをキーに、そのコールサインでのバンド毎QSO数の配列をValueに持つDictionary
             Dim callsignDictionary As New Dictionary(Of String, Integer())
@@ -362,24 +361,24 @@ Public Class FormXxxCC
             Do While Not originalLogFileReader.EndOfStream
                 'ログを１件取得する
                 logRec = originalLogFileReader.ReadLine()
-                logItem = logText.SplitLogItem(logRec)
+                logItems = logText.SplitLogItem(logRec)
 
                 ' bandIndex must lie in 1..16 to land in a report column. A value outside 0..16
                 ' throws here, and the Catch below shows it.
-                bandIndex = logText.BandDecode(logItem(4))
+                bandIndex = logText.BandDecode(logItems(LogItem.freq))
 
-                logDateTime = logText.GetDateTime(logItem(8), logItem(9), logItem(10))
+                logDateTime = logText.GetDateTime(logItems(LogItem._date), logItems(LogItem.time), logItems(LogItem.tz))
 
                 If isDateInPeriod(logDateTime, periodIndex) = True _
-                        AndAlso Regex.IsMatch(logItem(5), selectModeRegex) = True Then
-                    If callsignDictionary.ContainsKey(logItem(0)) = False Then
+                        AndAlso Regex.IsMatch(logItems(LogItem.mode), selectModeRegex) = True Then
+                    If callsignDictionary.ContainsKey(logItems(LogItem.callsign)) = False Then
                         'なければ 0 で初期自して、ディクショナリを作る
-                        callsignDictionary.Add(logItem(0), CType(count.Clone, Integer()))
+                        callsignDictionary.Add(logItems(LogItem.callsign), CType(count.Clone, Integer()))
                     End If
-                    callsignDictionary(logItem(0))(0) += 1
+                    callsignDictionary(logItems(LogItem.callsign))(0) += 1
                     ' The total and the band cell rise together, so Value(0) equals the sum of the
                     ' band cells only if each bandIndex is 1 or more.
-                    callsignDictionary(logItem(0))(bandIndex) += 1
+                    callsignDictionary(logItems(LogItem.callsign))(bandIndex) += 1
                 End If
             Loop
             originalLogFileReader.Close()
